@@ -34,7 +34,7 @@ Partial Public Class Form1
 
         TSL_Status.Visible = True
 
-        JK_Bibliotekax_4.Module_JK_Licencja._Czy_Wersja_Demo = JK_Bibliotekax_4.Module_JK_Licencja._Czy_Wersja_Demo
+        demo = JK_Bibliotekax_4.Module_JK_Licencja._Czy_Wersja_Demo
 
         JK_Bibliotekax_4.JK_Rejestry.Rejestr_Zapisz("Parametry2", JK_Bibliotekax_4.Module_JK_Funkcje.JK_Kr(JK_Bibliotekax_4.Module_JK_Funkcje.JK_Kr(CDate(Date.Now).ToString + CStr(12345), True, ""), True, ""), False)
 

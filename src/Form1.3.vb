@@ -397,6 +397,7 @@ Partial Public Class Form1
     ' Realizacja maps TrN_ZwroconoCalaIlosc: 1 gives '', 2 gives 'C', and any other value gives
     ' 'Z'. Only values below 3 of the current type are loaded.
     DataGridView_DOK.DataSource = Tabela_Select("*, CASE TrN_ZwroconoCalaIlosc WHEN 1 THEN '' WHEN 2 THEN 'C' ELSE 'Z' END AS Realizacja, CDN.Kontrahenci.Knt_Kod AS Podmiot", "CDN.TraNag INNER JOIN CDN.Kontrahenci ON CDN.TraNag.TrN_PodID = CDN.Kontrahenci.Knt_KntId", "TrN_Bufor=0 and TrN_ZwroconoCalaIlosc < 3 and Trn_TypDokumentu = " & _TypDokumentu, "", False, 0)
+    DataGridView_DOK.DataSource.DefaultView.RowFilter = "Trn_NumerPelny LIKE '%" & TextBox_Filtr_DOK.Text.Trim.Replace("'", "''") & "%' OR Podmiot LIKE '%" & TextBox_Filtr_DOK.Text.Trim.Replace("'", "''") & "%'"
   End Sub
   Private Sub Wczytaj_DOK_POZ()           'Wczytuje pozycje z dokumentu
     DataGridView_DOK_POZ.AutoGenerateColumns = False
@@ -405,6 +406,7 @@ Partial Public Class Form1
       ' so the WHERE clause has two groups. With no matching TraSElem rows, SUM gives NULL and
       ' both columns are NULL.
       DataGridView_DOK_POZ.DataSource = Tabela_Select("*,(tre_iloscjm -  (SELECT SUM(TrS_Ilosc) AS Pozostaje  FROM CDN.TraSElem WHERE     (TrS_TrEId = Tre_TrEId) AND (TrS_TrEIdWydania <> 0) AND (TrS_ZwrId <> 0) OR (TrS_TrEId = Tre_TrEId) AND (TrS_TrEIdWydania = 0) AND (TrS_ZwrId IS NULL))  ) as Zrealizowano, (SELECT SUM(TrS_Ilosc) AS Pozostaje  FROM CDN.TraSElem WHERE     (TrS_TrEId = Tre_TrEId) AND (TrS_TrEIdWydania <> 0) AND (TrS_ZwrId <> 0) OR (TrS_TrEId = Tre_TrEId) AND (TrS_TrEIdWydania = 0) AND (TrS_ZwrId IS NULL)) as Pozostaje", "CDN.TraElem", "Tre_TrnID = " & DataGridView_DOK.SelectedRows(0).Cells("DataGridViewTextBoxColumn1").Value, "", False, 0)
+      DataGridView_DOK_POZ.DataSource.DefaultView.RowFilter = "TrE_TwrKod LIKE '%" & TextBox_Filtr_DOK_POZ.Text.Trim.Replace("'", "''") & "%' OR TrE_TwrNazwa LIKE '%" & TextBox_Filtr_DOK_POZ.Text.Trim.Replace("'", "''") & "%'"
     Else
       DataGridView_DOK_POZ.DataSource = Nothing
     End If

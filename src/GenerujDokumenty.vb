@@ -12,6 +12,11 @@ Module GenerujDokumenty
     ''' </summary>
     Public _Lokalizacja_ID As Integer = -1
 
+    ''' <summary>
+    ''' The mode of the main window: -1 PZ, -2 WZ, 309 ZD to PZ, 308 RO to WZ.
+    ''' </summary>
+    Public _TypDokumentu As Integer = 0
+
     Private Sub Generuj_DOK()
 
         ' The previous status is kept so it can be restored after both success and error.
