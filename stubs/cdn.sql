@@ -49,7 +49,7 @@ CREATE VIEW cdn.TwrGrupyView AS WITH RECURSIVE g AS (
     FROM cdn.TwrGrupy t JOIN g ON t.TwG_GrONumer = g.GIDNumer WHERE t.TwG_GIDTyp = -16 AND t.TwG_GIDNumer <> 0)
   SELECT * FROM g;
 
-INSERT INTO cdn.DefAtrybuty VALUES (3, 'LOKALIZACJA', 1, 1), (12, 'KOLOR', 1, 1), (55, 'PRODUCENT', 1, 1), (60, 'POLKA', 1, 3);
+INSERT INTO cdn.DefAtrybuty VALUES (3, 'LOKALIZACJA', 1, 1), (12, 'KOLOR', 1, 1), (55, 'PRODUCENT', 1, 1), (60, 'POLKA', 1, 3), (70, 'WAGA', 1, 2);
 INSERT INTO cdn.DefAtrElem (DAE_DeAId, DAE_Wartosc) VALUES (60, 'P1'), (60, 'P2');
 INSERT INTO cdn.TwrGrupy (TwG_GIDTyp, TwG_GIDNumer, TwG_GrOTyp, TwG_GrONumer, TwG_Kod) VALUES
   (-16, 0, -16, 0, 'Grupa główna'), (-16, 1, -16, 0, 'NARZEDZIA'), (-16, 2, -16, 1, 'MLOTKI'), (-16, 3, -16, 0, 'ELEKTRYKA'),
