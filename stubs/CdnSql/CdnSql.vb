@@ -175,14 +175,15 @@ Public Module Tsql
     End Function
 
     ''' <summary>
-    ''' [name] outside string literals: a plain name loses its brackets (case-blind, as on SQL
-    ''' Server), any other is quoted.
+    ''' Outside string literals: [name] loses its brackets where it is a plain name (case-blind, as on
+    ''' SQL Server), any other is quoted; LIKE is case-blind, as in SQL Server's usual collation.
     ''' </summary>
     Private Function Nazwy(Polecenie As String) As String
         Dim czesci As String() = Polecenie.Split("'"c)
         For i As Integer = 0 To czesci.Length - 1 Step 2
             czesci(i) = Regex.Replace(czesci(i), "\[([^\]]*)\]",
-                                      Function(m) If(Regex.IsMatch(m.Groups(1).Value, "^[A-Za-z_]\w*$"), m.Groups(1).Value, """" & m.Groups(1).Value & """"))
+                                      Function(m) If(Regex.IsMatch(m.Groups(1).Value, "^[A-Za-z_][A-Za-z0-9_]*$"), m.Groups(1).Value, """" & m.Groups(1).Value & """"))
+            czesci(i) = Regex.Replace(czesci(i), "\bLIKE\b", "ILIKE", RegexOptions.IgnoreCase)
         Next
         Return String.Join("'", czesci)
     End Function

@@ -58,12 +58,14 @@ Public Module Pomoc
     ''' <summary>
     ''' The main window, shown once and put back in the given mode.
     ''' </summary>
-    Public Function Okno(Tryb As RadioButton) As Form1
+    Public Function Okno(Tryb As String) As Form1
         Dim f As Form1 = JK_OPT_Cechy.My.MyProject.Forms.Form1
         If Not f.Visible Then f.Show()
+        f._Czy_Sprawdzac_Cechy_W_Optimie = False
         f.RB_Skanowanie.Checked = True
-        Tryb.Checked = False
-        Tryb.Checked = True
+        Dim rb As RadioButton = f.Controls.Find(Tryb, True)(0)
+        rb.Checked = False
+        rb.Checked = True
         f.DGV_Pozycje.Rows.Clear()
         Return f
     End Function
@@ -114,6 +116,15 @@ Public Module Pomoc
 
     Public Function Kolumna(Siatka As DataGridView, Nazwa As String) As List(Of String)
         Return (From r As DataGridViewRow In Siatka.Rows Select Wartosc = r.Cells(Nazwa).Value.ToString).ToList
+    End Function
+
+    Public Sub Skanuj(f As Form1, Tekst As String)
+        f.TextBox_SKANUJ.Text = Tekst
+        f.Button_DoDokumentu.PerformClick()
+    End Sub
+
+    Public Function Linie_Statusu() As List(Of String)
+        Return Kolumna(JK_Bibliotekax_4.Form_Status_Okno.DGV_Status, "Opis")
     End Function
 
     Public Function Baza(Polecenie As String) As DataTable

@@ -7,8 +7,8 @@ Public Class StartTests
     <Fact>
     Public Sub Start_opens_in_RO_mode_with_the_version_the_tree_and_the_documents()
         UI(Sub()
-               Dim f As Form1 = JK_OPT_Cechy.My.MyProject.Forms.Form1
-               If Not f.Visible Then f.Show()
+               Dim f As New Form1
+               f.Show()
                Assert.Equal("OPT Cechy [ver.1.0.0.0]  wersja demo", f.Text)
                Assert.True(f.RB_ROWZ.Checked)
                Assert.Equal("Grupa główna", f.TreeView_Grupy.Nodes(0).Text)
@@ -16,6 +16,7 @@ Public Class StartTests
                Assert.Equal("MLOTKI", f.TreeView_Grupy.Nodes(0).Nodes(1).Nodes(0).Text)
                Assert.Equal({"RO/1/2026"}, Kolumna(f.DataGridView_DOK, "DataGridViewTextBoxColumn2").ToArray)
                Assert.Equal(4, f.DGV_Towary.Rows.Count)
+               f.Dispose()
            End Sub)
     End Sub
 
