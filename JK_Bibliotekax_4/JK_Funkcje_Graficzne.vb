@@ -44,7 +44,7 @@ Public Module JK_Funkcje_Graficzne
         For i As Integer = 0 To If(JedenPrzycisk, 0, 2)
             If teksty(i) = "" And ikony(i) = _Button_Ikona.Brak Then Continue For
             Dim numer As Integer = i + 1
-            Dim b As New Button With {.Name = "Przycisk" & numer, .Text = If(teksty(i) = "" , "OK", teksty(i)),
+            Dim b As New Button With {.Name = "Przycisk" & numer, .Text = If(teksty(i) = "", "OK", teksty(i)),
                                       .Location = New Point(60 + i * 130, 155), .Size = New Size(120, 30)}
             AddHandler b.Click, Sub()
                                     wybrany = numer
