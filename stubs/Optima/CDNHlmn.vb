@@ -52,19 +52,27 @@ Namespace CDNHlmn
         ''' </summary>
         Default Public ReadOnly Property Item(Filtr As String) As DokumentHaMag
             Get
-                Dim n As DataTable = Sesja.Connection.Wykonaj("SELECT * FROM CDN.TraNag WHERE " & Filtr)
-                If n.Rows.Count = 0 Then Throw New Exception("Nie ma dokumentu: " & Filtr)
-                Dim w As DataRow = n.Rows(0)
-                Dim d As New DokumentHaMag(Sesja) With {.ID = w("TrN_TrNID"), .Rodzaj = w("TrN_Rodzaj"), .TypDokumentu = w("TrN_TypDokumentu"),
-                    .NumerPelny = w("TrN_NumerPelny"), .MagazynZrodlowyID = w("TrN_MagZrdId"), .Bufor = w("TrN_Bufor"),
-                    .Podmiot = New Kontrahent With {.ID = w("TrN_PodID")}}
-                For Each e As DataRow In Sesja.Connection.Wykonaj("SELECT * FROM CDN.TraElem WHERE TrE_TrNId = @p0 ORDER BY TrE_TrEID", d.ID).Rows
-                    d.Elementy.Lista.Add(New ElementHaMagClass(d) With {.ID = e("TrE_TrEID"), .TowarKod = e("TrE_TwrKod"), .IloscJM = e("TrE_IloscJM")})
-                Next
+                Dim d As DokumentHaMag = Wczytaj(Filtr)
                 Sesja.Dokumenty.Add(d)
                 Return d
             End Get
         End Property
+
+        ''' <summary>
+        ''' Reads the document without making it part of the session's save.
+        ''' </summary>
+        Friend Function Wczytaj(Filtr As String) As DokumentHaMag
+            Dim n As DataTable = Sesja.Connection.Wykonaj("SELECT * FROM CDN.TraNag WHERE " & Filtr)
+            If n.Rows.Count = 0 Then Throw New Exception("Nie ma dokumentu: " & Filtr)
+            Dim w As DataRow = n.Rows(0)
+            Dim d As New DokumentHaMag(Sesja) With {.ID = w("TrN_TrNID"), .Rodzaj = w("TrN_Rodzaj"), .TypDokumentu = w("TrN_TypDokumentu"),
+                .NumerPelny = w("TrN_NumerPelny"), .MagazynZrodlowyID = w("TrN_MagZrdId"), .Bufor = w("TrN_Bufor"),
+                .Podmiot = New Kontrahent With {.ID = w("TrN_PodID")}}
+            For Each e As DataRow In Sesja.Connection.Wykonaj("SELECT * FROM CDN.TraElem WHERE TrE_TrNId = @p0 ORDER BY TrE_TrEID", d.ID).Rows
+                d.Elementy.Lista.Add(New ElementHaMagClass(d) With {.ID = e("TrE_TrEID"), .TowarKod = e("TrE_TwrKod"), .IloscJM = e("TrE_IloscJM")})
+            Next
+            Return d
+        End Function
 
     End Class
 
@@ -267,13 +275,13 @@ Namespace CDNHlmn
                                      ByRef Bufor As Integer, ByRef ID1 As Integer, ByRef ID2 As Integer)
             Dim nowy As New DokumentHaMag(Sesja) With {.Rodzaj = TypDocelowy * 1000, .TypDokumentu = TypDocelowy, .Bufor = 1}
             For Each w As DataRow In Lista.Wiersze.Rows
-                Dim n As DataRow = Sesja.Connection.Wykonaj("SELECT * FROM CDN.TraNag WHERE TrN_TrNID = @p0", w(0)).Rows(0)
-                nowy.MagazynZrodlowyID = n("TrN_MagZrdId")
-                nowy.Podmiot = New Kontrahent With {.ID = n("TrN_PodID")}
-                For Each e As DataRow In Sesja.Connection.Wykonaj("SELECT * FROM CDN.TraElem WHERE TrE_TrNId = @p0 ORDER BY TrE_TrEID", w(0)).Rows
+                Dim zrodlo As DokumentHaMag = New DokumentyHaMag(Sesja).Wczytaj("TrN_TrNID = " & CInt(w(0)))
+                nowy.MagazynZrodlowyID = zrodlo.MagazynZrodlowyID
+                nowy.Podmiot = zrodlo.Podmiot
+                For Each e As ElementHaMagClass In zrodlo.Elementy
                     Dim el As ElementHaMagClass = nowy.Elementy.AddNew
-                    el.TowarKod = e("TrE_TwrKod")
-                    el.IloscJM = e("TrE_IloscJM")
+                    el.TowarKod = e.TowarKod
+                    el.IloscJM = e.IloscJM
                 Next
             Next
             nowy.Zapisz()
