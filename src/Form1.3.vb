@@ -165,9 +165,9 @@ Partial Public Class Form1
         ' Both calls send the same text. Only the second argument changes, once more than five
         ' warnings are counted.
         If Form_Status_Ostrzezen > 5 Then
-          Form_Status_Dodaj_Opis("#P" & DGV_Pozycje.Rows(Nr_Wiersza).Cells("DGV_Pozycje_Kod").Value & " <=> " & DGV_Pozycje.Rows(Nr_Wiersza).Cells("DGV_Pozycje_Cecha").Value.ToString.Trim & " Już skanowano! - Powiela się! - Nie dodam do dokumentu!", True, "", False, False)
+          Form_Status_Dodaj_Opis("#P" & DGV_Pozycje.Rows(Nr_Wiersza).Cells("DGV_Pozycje_Kod").Value & " <=> " & LC & " Już skanowano! - Powiela się! - Nie dodam do dokumentu!", True, "", False, False)
         Else
-          Form_Status_Dodaj_Opis("#P" & DGV_Pozycje.Rows(Nr_Wiersza).Cells("DGV_Pozycje_Kod").Value & " <=> " & DGV_Pozycje.Rows(Nr_Wiersza).Cells("DGV_Pozycje_Cecha").Value.ToString.Trim & " Już skanowano! - Powiela się! - Nie dodam do dokumentu!", False, "", False, False)
+          Form_Status_Dodaj_Opis("#P" & DGV_Pozycje.Rows(Nr_Wiersza).Cells("DGV_Pozycje_Kod").Value & " <=> " & LC & " Już skanowano! - Powiela się! - Nie dodam do dokumentu!", False, "", False, False)
         End If
       Else
         L_POZ_NO += 1

@@ -6,8 +6,8 @@ Module Module_Funkcja_SQL
     ''' Creates the program's own functions in the ERP's database, which its queries call:
     ''' JK_Dostepne_Dostawy(product, warehouse, mode) gives the product's deliveries still available in
     ''' the warehouse (mode 0: all of them); JK_Dostepne_Dostawy_Lokalizacja(..., attribute) the same
-    ''' with the value of the attribute as Lokalizacja and each slot's attribute code as TsD_CechaN_Kod;
-    ''' JK_Oddaj_TwrID_dla_Cechy('id,id', text) the products whose listed attributes hold the text.
+    ''' with the value of the attribute as Lokalizacja and each slot's attribute code as TsD_CechaN_Kod
+    ''' ('' for an empty slot); JK_Oddaj_TwrID_dla_Cechy('id,id', text) the products whose listed attributes hold the text.
     ''' </summary>
     Public Sub Funkcja_SQL()
         Dim _Lokalizacja As String = ""
@@ -15,7 +15,7 @@ Module Module_Funkcja_SQL
         Dim _Atrybuty As String = ""
         For _i As Integer = 1 To 10
             _Lokalizacja &= " WHEN TsD_Cecha" & _i & "_DeAId = @DeAID THEN TsD_Cecha" & _i & "_Wartosc"
-            _Kody &= ", A" & _i & ".DeA_Kod AS TsD_Cecha" & _i & "_Kod"
+            _Kody &= ", ISNULL(A" & _i & ".DeA_Kod, '') AS TsD_Cecha" & _i & "_Kod"
             _Atrybuty &= " LEFT JOIN CDN.DefAtrybuty A" & _i & " ON A" & _i & ".DeA_DeAId = D.TsD_Cecha" & _i & "_DeAId"
         Next
 

@@ -78,8 +78,8 @@ INSERT INTO cdn.TraElem (TrE_TrEID, TrE_TrNId, TrE_TwrId, TrE_TwrKod, TrE_TwrNaz
 INSERT INTO cdn.TraSElem (TrS_TrEId, TrS_Ilosc, TrS_TrEIdWydania, TrS_ZwrId) VALUES (4, 4, 0, NULL), (5, 2, 0, NULL), (6, 2, 0, NULL), (7, 1, 0, NULL), (8, 1, 0, NULL);
 INSERT INTO cdn.TraSElemDost (TsD_TrEId, TsD_TwrId, TsD_MagId, TsD_NumerPelny, TsD_NumerObcy, TsD_Ilosc, TsD_IloscDostepna,
   TsD_Cecha1_DeAId, TsD_Cecha1_Wartosc, TsD_Cecha2_DeAId, TsD_Cecha2_Wartosc) VALUES
-  (1, 1, 1, 'PZ/1/2026', 'F/100', 2, 2, 3, 'A-01-01', 12, 'CZERWONY'),
   (1, 1, 1, 'PZ/1/2026', 'F/100', 1, 1, 3, 'A-01-02', 0, ''),
+  (1, 1, 1, 'PZ/1/2026', 'F/100', 2, 2, 3, 'A-01-01', 12, 'CZERWONY'),
   (1, 1, 1, 'PZ/1/2026', 'F/100', 1, 0, 3, 'A-09-09', 0, ''),
   (2, 2, 1, 'PZ/1/2026', 'F/100', 2, 2, 3, 'B-02-01', 0, ''),
   (2, 2, 2, 'PZ/1/2026', 'F/100', 1, 1, 3, 'Z-99-99', 0, ''),

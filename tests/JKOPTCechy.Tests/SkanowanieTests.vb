@@ -14,10 +14,10 @@ Public Class SkanowanieTests
                Assert.Equal({"OK", "Już w Optimie"}, Kolumna(f.DGV_Pozycje, "DGV_Pozycje_STATUS"))
                Assert.Equal({"MLOTEK-01", "MLOTEK-01"}, Kolumna(f.DGV_Pozycje, "DGV_Pozycje_Kod"))
                Dim ostrzezenia As Integer = Form_Status_Ostrzezen
-               Skanuj(f, "N-01,N-02")
+               Skanuj(f, "N-02,N-01")
                Assert.Equal({"N-01", "A-01-01", "N-02"}, Kolumna(f.DGV_Pozycje, "DGV_Pozycje_Cecha"))
                Assert.Equal(ostrzezenia + 1, Form_Status_Ostrzezen)
-               Assert.Contains("Już skanowano!", Linie_Statusu.Last)
+               Assert.Contains("MLOTEK-01 <=> N-01 Już skanowano!", Linie_Statusu.Last)
                Assert.Equal("", f.TextBox_SKANUJ.Text)
            End Sub)
     End Sub
@@ -93,13 +93,14 @@ Public Class SkanowanieTests
                Wybierz(f.DGV_Towary, "DGV_Towary_Kod", "MLOTEK-01")
                f.RB_LISTA_CECH.Checked = True
                Application.DoEvents()
-               Assert.Equal({"A-01-01", "A-01-02"}, Kolumna(f.DGV_Cechy, "LOKALIZACJA"))
+               ' The first lot leaves slot 2 empty, the second holds KOLOR there (stubs/cdn.sql).
+               Assert.Equal({"A-01-02", "A-01-01"}, Kolumna(f.DGV_Cechy, "LOKALIZACJA"))
                For Each r As DataGridViewRow In f.DGV_Cechy.Rows
                    r.Cells("DGV_Cechy_check").Value = True
                Next
                f.DGV_Cechy.Rows(1).Selected = True
                f.Button_DoDokumentu.PerformClick()
-               Assert.Equal({"A-01-01", "A-01-02"}, Kolumna(f.DGV_Pozycje, "DGV_Pozycje_Cecha"))
+               Assert.Equal({"A-01-02", "A-01-01"}, Kolumna(f.DGV_Pozycje, "DGV_Pozycje_Cecha"))
                f.DGV_Pozycje.Rows.Clear()
                f.TextBox_Filtr_Cechy.Text = "A-01-02"
                f.Button_Filtruj_Cechy.PerformClick()
