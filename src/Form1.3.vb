@@ -9,6 +9,8 @@ Partial Public Class Form1
 
   Private Sub Button_DoDokumentu_Click(sender As Object, e As EventArgs) Handles Button_DoDokumentu.Click
     'DO Dokumentu
+    ' Without a selected product or document line the entries have no row to belong to.
+    If (_TypDokumentu > 0 And DataGridView_DOK_POZ.SelectedRows.Count = 0) Or (_TypDokumentu < 0 And DGV_Towary.SelectedRows.Count = 0) Then Exit Sub
     Dodawanie = True
     DGV_Pozycje.Enabled = False
 
@@ -122,7 +124,7 @@ Partial Public Class Form1
 
     'tutaj przygotowujemy cechy do zapisania albo wywalenia... 
 
-    Dim L_POZ As Integer = T_LCECH.Count - 1
+    Dim L_POZ As Integer = T_LCECH.Count
     Dim L_POZ_OK As Integer = 0
     Dim L_POZ_NO As Integer = 0
     Dim CechyWPozycjach As New ArrayList
@@ -138,7 +140,7 @@ Partial Public Class Form1
 
       ' PROGRESS
       If (L_POZ_OK \ 20) = (L_POZ_OK / 20) Then
-        ' L_POZ is Count - 1, so a batch of 50 shows "(20 z 49)".
+        ' L_POZ is Count, so a batch of 50 shows "(20 z 50)".
         TSL_Status.Text = "(" & L_POZ_OK & " z " & L_POZ & ") "
         Application.DoEvents()
       End If
@@ -154,8 +156,8 @@ Partial Public Class Form1
       If Not T_LCECH.IndexOf(LC) = L_POZ_OK Then
         If Not T_LCECH.IndexOf(LC) = T_LCECH.LastIndexOf(LC) Then PowielP = True ' Czy Powiela się w Tabeli
       End If
-      ' This catches values already in the grid and values added earlier in this batch.
-      If CechyWPozycjach.IndexOf(LC) > -1 Then PowielP = True 'Czy istnieje już w tabeli
+      ' This catches values already in the grid and values added earlier in this batch, in any case.
+      If CechyWPozycjach.IndexOf(LC.ToUpper) > -1 Then PowielP = True 'Czy istnieje już w tabeli
 
       ' Incremented after the duplicate test and also for rejected entries. L_POZ_OK therefore
       ' counts every processed entry, while L_POZ_NO counts only added rows.
@@ -176,7 +178,7 @@ Partial Public Class Form1
 
 
         ' Recording the value here makes a later repeat in the same batch fail the test above.
-        CechyWPozycjach.Add(LC) 'LISTA CECH W POZYCJI - POZYCJE DOKUMENTU - żeby zapobiegnąć powielania cech - kilka razy zeskanowano ta sama cecha np 11111111...
+        CechyWPozycjach.Add(LC.ToUpper) 'LISTA CECH W POZYCJI - POZYCJE DOKUMENTU - żeby zapobiegnąć powielania cech - kilka razy zeskanowano ta sama cecha np 11111111...
 
 
         ' For receipts (-1, 309), a value already in Optima is marked as a warning. For issues
@@ -247,8 +249,8 @@ Partial Public Class Form1
       Dim Loki As Double = 0
       ' Appending "" turns an empty or Nothing cell into "", which is treated as 0.
       If DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_SKAN").Value & "" = "" Then Loki = 0 Else Loki = DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_SKAN").Value
-      ' Adds all processed entries, including those rejected as repeats.
-      DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_SKAN").Value = Loki + L_POZ_OK
+      ' Adds the entries that became rows, not those rejected as repeats.
+      DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_SKAN").Value = Loki + L_POZ_NO
     End If
 
 

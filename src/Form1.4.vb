@@ -119,14 +119,14 @@ Partial Public Class Form1
              " *"
 
             ' For negative types the item comes from DGV_Towary; otherwise it comes from the
-            ' selected document line.
+            ' selected document line, and with none the list stays empty.
             If _TypDokumentu < 0 Then 'DOSTAWA 
 
                 ' Single quotes are doubled so the filter text stays inside the Lokalizacja
                 ' literal.
                 dt = JK_Bibliotekax_4.Module_JK_Tabele.Tabela_Select(_Src_Select, "dbo.JK_Dostepne_Dostawy_Lokalizacja(" & DGV_Towary.SelectedRows(0).Cells("DGV_Towary_ID").Value & "," & _ID_Magazynu & ", 0, " & GenerujDokumenty._Lokalizacja_ID & ")",
                                   IIf(TextBox_Filtr_Cechy.Text.Trim <> "", "Lokalizacja = '" & TextBox_Filtr_Cechy.Text.Replace("'", "''") & "'", ""), "", False, 0)
-            Else 'RW 
+            ElseIf DataGridView_DOK_POZ.SelectedRows.Count > 0 Then 'RW 
 
                 dt = JK_Bibliotekax_4.Module_JK_Tabele.Tabela_Select(_Src_Select, "dbo.JK_Dostepne_Dostawy_Lokalizacja(" & DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_TwrID").Value & "," & _ID_Magazynu & ", 0, " & GenerujDokumenty._Lokalizacja_ID & ")",
                                        IIf(TextBox_Filtr_Cechy.Text.Trim <> "", "Lokalizacja = '" & TextBox_Filtr_Cechy.Text.Replace("'", "''") & "'", ""), "", False, 0)
@@ -238,6 +238,7 @@ Partial Public Class Form1
             Label_KNT.Text = "!NIEOKREŚLONY!"
             Label_KNT.Tag = 1
         End If
+        f.Dispose()
     End Sub
 
     Private Sub Button_Kasuj_Zaznaczone_Click(sender As Object, e As EventArgs) Handles Button_Kasuj_Zaznaczone.Click

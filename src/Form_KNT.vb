@@ -34,9 +34,9 @@ Public Class Form_KNT
         If TextBox_KNT.Text.Trim <> "" Then
             TOP = ""
             ' Single quotes are doubled so the typed text cannot end the SQL literal.
-            WhereK = " (knt_kod like '%" & TextBox_KNT.Text.Trim.Replace("'", "''") & "%') and " &
-                     " (knt_kod like '%" & TextBox_KNT.Text.Trim.Replace("'", "''") & "%') and " &
-                     " (knt_kod like '%" & TextBox_KNT.Text.Trim.Replace("'", "''") & "%') "
+            WhereK = " (knt_kod like '%" & TextBox_KNT.Text.Trim.Replace("'", "''") & "%') or " &
+                     " (knt_nazwa1 + ' ' + knt_nazwa2 + ' ' + knt_nazwa3 like '%" & TextBox_KNT.Text.Trim.Replace("'", "''") & "%') or " &
+                     " (knt_miasto like '%" & TextBox_KNT.Text.Trim.Replace("'", "''") & "%') "
         End If
         DGV_KNT.DataSource = Tabela_Select(
             TOP & " knt_kntid, knt_kod, knt_nazwa1 + ' ' + knt_nazwa2 + ' ' + knt_nazwa3 as Knt_Nazwa1, Knt_Miasto", "cdn.kontrahenci",

@@ -378,6 +378,7 @@ Module GenerujDokumenty
 
         Catch ex As Exception
             oo()
+            GenerujDokumenty_BLAD = True
             Form_Status_Dodaj_Opis("#CBłąd: " & ex.Message)
 
             LOG_Zapisz_do_LOGu("Błąd!: " & ex.Message)
@@ -392,15 +393,17 @@ Module GenerujDokumenty
 
     Public Sub Generuj_Dokumenty()
 
+        GenerujDokumenty_BLAD = False
         Try
             ' Generation runs only when the automatic login succeeds. Otherwise nothing is
-            ' created, but logout still runs.
+            ' created, the run counts as failed, and logout still runs.
             If JK_CDN_LogowanieAutomatyczne("KB;HA+") Then
                 Generuj_DOK()
+            Else
+                GenerujDokumenty_BLAD = True
             End If
         Catch ex As Exception
-            ' Errors caught inside Generuj_DOK do not reach this point and leave the flag
-            ' unchanged.
+            ' Errors caught inside Generuj_DOK do not reach this point; they set the flag there.
             GenerujDokumenty_BLAD = True
             If Not IsNothing(ex.InnerException) Then
                 Form_Status_Dodaj_Opis("#CBłąd: " & ex.Message & " " & ex.InnerException.Message)

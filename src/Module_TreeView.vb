@@ -33,9 +33,8 @@ Module Module_TreeView
 
         Try
             TreeView_CheckList = ""
-            ' Only the first root and its subtree are scanned; an empty tree throws here, and
-            ' after oo() the function returns Nothing.
-            TreeView_OddajChecked1(_TreeView.Nodes(0))
+            ' Only the first root and its subtree are scanned; an empty tree gives "-1" below.
+            If _TreeView.Nodes.Count > 0 Then TreeView_OddajChecked1(_TreeView.Nodes(0))
 
             If TreeView_CheckList.Trim = "" Then
                 If Not IsNothing(_TreeView.SelectedNode) Then

@@ -14,10 +14,10 @@ Public Class SkanowanieTests
                Assert.Equal({"OK", "Już w Optimie"}, Kolumna(f.DGV_Pozycje, "DGV_Pozycje_STATUS"))
                Assert.Equal({"MLOTEK-01", "MLOTEK-01"}, Kolumna(f.DGV_Pozycje, "DGV_Pozycje_Kod"))
                Dim ostrzezenia As Integer = Form_Status_Ostrzezen
-               Skanuj(f, "N-02,N-01")
+               Skanuj(f, "N-02,n-01")
                Assert.Equal({"N-01", "A-01-01", "N-02"}, Kolumna(f.DGV_Pozycje, "DGV_Pozycje_Cecha"))
                Assert.Equal(ostrzezenia + 1, Form_Status_Ostrzezen)
-               Assert.Contains("MLOTEK-01 <=> N-01 Już skanowano!", Linie_Statusu.Last)
+               Assert.Contains("MLOTEK-01 <=> n-01 Już skanowano!", Linie_Statusu.Last)
                Assert.Equal("", f.TextBox_SKANUJ.Text)
            End Sub)
     End Sub
@@ -44,7 +44,7 @@ Public Class SkanowanieTests
                Dim linia As DataGridViewRow = f.DataGridView_DOK_POZ.SelectedRows(0)
                Assert.Equal(1D, CDec(linia.Cells("DataGridView_DOK_POZ_Ilosc_Zrealizowano").Value))
                Assert.Equal(4D, CDec(linia.Cells("DataGridView_DOK_POZ_Ilosc").Value))
-               Skanuj(f, "Z-01 Z-02")
+               Skanuj(f, "Z-01 Z-02 Z-01")
                Assert.Equal(2, CInt(linia.Cells("DataGridView_DOK_POZ_SKAN").Value))
                Assert.Equal({"OK", "OK"}, Kolumna(f.DGV_Pozycje, "DGV_Pozycje_STATUS"))
            End Sub)
@@ -70,6 +70,10 @@ Public Class SkanowanieTests
                f.TextBox_Filtr_DOK.Text = "ALFA"
                f.Button_Filtruj_DOK.PerformClick()
                Assert.Equal(0, f.DataGridView_DOK.Rows.Count)
+               Skanuj(f, "X-01")
+               Assert.Equal(0, f.DGV_Pozycje.Rows.Count)
+               f.RB_LISTA_CECH.Checked = True
+               Assert.Equal(0, f.DGV_Cechy.Rows.Count)
                f.TextBox_Filtr_DOK.Text = "beta"
                f.Button_Filtruj_DOK.PerformClick()
                Assert.Equal(1, f.DataGridView_DOK.Rows.Count)
@@ -148,8 +152,14 @@ Public Class SkanowanieTests
         UI(Sub()
                Dim f As Form1 = Okno("RB_WZ")
                Dim wszystkich As Integer = 0
+               Dim znalezione As New List(Of String)
                Gdy_Otwarte("Form_KNT", Sub(k As Form_KNT)
                                            wszystkich = k.DGV_KNT.Rows.Count
+                                           For Each tekst In {"sklep b", "warsz"}
+                                               k.TextBox_KNT.Text = tekst
+                                               k.Button_Filtruj_KNT.PerformClick()
+                                               znalezione.AddRange(Kolumna(k.DGV_KNT, "DGV_KNT_KOD"))
+                                           Next
                                            k.TextBox_KNT.Text = "alf"
                                            k.Button_Filtruj_KNT.PerformClick()
                                            k.DGV_KNT.Rows(0).Selected = True
@@ -157,6 +167,7 @@ Public Class SkanowanieTests
                                        End Sub)
                f.Button_KNT.PerformClick()
                Assert.Equal(3, wszystkich)
+               Assert.Equal({"BETA", "BETA"}, znalezione)
                Assert.Equal("Hurtownia Alfa ", f.Label_KNT.Text)
                Assert.Equal(2, CInt(f.Label_KNT.Tag))
                Gdy_Otwarte("Form_KNT", Sub(k) k.Close())

@@ -15,6 +15,11 @@ Public Class TowaryTests
                    Assert.Equal({proba(1)}, Kolumna(f.DGV_Towary, "DGV_Towary_Kod"))
                Next
                Assert.Equal("Nazwa", f.DGV_Towary_Nazwa.HeaderText)
+               f.TextBox_SKANUJ.Text = "X-01"
+               f.TextBox_Filtr_TWR.Text = "brak"
+               f.Button_Filtruj_TWR.PerformClick()
+               f.Button_DoDokumentu.PerformClick()
+               Assert.Equal(0, f.DGV_Pozycje.Rows.Count)
                f.Button_Filtruj_TWR_Kasuj.PerformClick()
                Assert.Equal("", f.TextBox_Filtr_TWR.Text)
                Assert.Equal(4, f.DGV_Towary.Rows.Count)

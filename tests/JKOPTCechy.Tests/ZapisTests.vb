@@ -118,12 +118,33 @@ Public Class ZapisTests
                f = Okno("RB_ROWZ")
                f._Czy_Sprawdzac_Cechy_W_Optimie = True
                Wybierz(f.DataGridView_DOK_POZ, "DataGridView_DOK_POZ_KOD", "MLOTEK-01")
-               Skanuj(f, "A-01-01,A-01-02,A-01-01")
+               Skanuj(f, "A-01-01,A-01-02,A-09-09")
                Odpowiedz(1)
                f.Button_Zapisz.PerformClick()
                Assert.Contains("więcej niż jest na dokumencie", Komunikaty.Last)
-               Assert.Equal(2, f.DGV_Pozycje.Rows.Count)
+               Assert.Equal(3, f.DGV_Pozycje.Rows.Count)
                Assert.Equal(dokumentow, Baza("SELECT COUNT(*) FROM CDN.TraNag").Rows(0)(0))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_failed_save_keeps_the_positions_and_the_status_window_and_the_next_save_clears_them()
+        UI(Sub()
+               Dim f As Form1 = Okno("RB_PZ")
+               Wybierz(f.DGV_Towary, "DGV_Towary_Kod", "KABEL-03")
+               ' Longer than the database keeps for an attribute's value, so writing the PZ fails.
+               Skanuj(f, New String("D"c, 101))
+               JK_Rejestry.Rejestr_Zapisz("Zamykaj okno statusu jak nie ma błędów <Tak/Nie>", "Tak", False)
+               Odpowiedz(1)
+               f.Button_Zapisz.PerformClick()
+               Assert.True(Form_Status_Okno.Visible)
+               Assert.Equal(1, f.DGV_Pozycje.Rows.Count)
+               f.DGV_Pozycje.Rows.Clear()
+               Skanuj(f, "D-01")
+               Odpowiedz(1)
+               f.Button_Zapisz.PerformClick()
+               Assert.False(Form_Status_Okno.Visible)
+               Assert.Equal(0, f.DGV_Pozycje.Rows.Count)
            End Sub)
     End Sub
 
