@@ -41,11 +41,11 @@ Partial Class Form1
     Public WithEvents Button_Filtruj_DOK_Kasuj As System.Windows.Forms.Button
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Public WithEvents Button_Kasuj_Pozycje As System.Windows.Forms.Button
-    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridView_DOK_ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridView_DOK_Realizacja As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridView_DOK_Numer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridView_DOK_Podmiot As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridView_DOK_Data As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents SplitContainer_DOK_POZ As System.Windows.Forms.SplitContainer
     Friend WithEvents Panel9 As System.Windows.Forms.Panel
     Public WithEvents Button_Filtruj_DOK_POZ As System.Windows.Forms.Button

@@ -61,11 +61,11 @@ Partial Class Form1
         Me.Button_Filtruj_DOK_Kasuj = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.DataGridView_DOK = New System.Windows.Forms.DataGridView()
-        Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.DataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.DataGridViewTextBoxColumn4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridView_DOK_ID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridView_DOK_Realizacja = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridView_DOK_Numer = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridView_DOK_Podmiot = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridView_DOK_Data = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Panel9 = New System.Windows.Forms.Panel()
         Me.Button_Filtruj_DOK_POZ = New System.Windows.Forms.Button()
         Me.TextBox_Filtr_DOK_POZ = New System.Windows.Forms.TextBox()
@@ -507,7 +507,7 @@ Partial Class Form1
         DataGridViewCellStyle8.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DataGridView_DOK.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle8
         Me.DataGridView_DOK.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView_DOK.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.Column1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4})
+        Me.DataGridView_DOK.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridView_DOK_ID, Me.DataGridView_DOK_Realizacja, Me.DataGridView_DOK_Numer, Me.DataGridView_DOK_Podmiot, Me.DataGridView_DOK_Data})
         Me.DataGridView_DOK.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.DataGridView_DOK.Location = New System.Drawing.Point(3, 21)
         Me.DataGridView_DOK.MultiSelect = False
@@ -520,51 +520,51 @@ Partial Class Form1
         Me.DataGridView_DOK.Size = New System.Drawing.Size(257, 231)
         Me.DataGridView_DOK.TabIndex = 93
         '
-        'DataGridViewTextBoxColumn1
+        'DataGridView_DOK_ID
         '
-        Me.DataGridViewTextBoxColumn1.DataPropertyName = "trn_trnid"
-        Me.DataGridViewTextBoxColumn1.HeaderText = "id"
-        Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
-        Me.DataGridViewTextBoxColumn1.Visible = False
-        Me.DataGridViewTextBoxColumn1.Width = 21
+        Me.DataGridView_DOK_ID.DataPropertyName = "trn_trnid"
+        Me.DataGridView_DOK_ID.HeaderText = "id"
+        Me.DataGridView_DOK_ID.Name = "DataGridView_DOK_ID"
+        Me.DataGridView_DOK_ID.Visible = False
+        Me.DataGridView_DOK_ID.Width = 21
         '
-        'Column1
+        'DataGridView_DOK_Realizacja
         '
-        Me.Column1.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
-        Me.Column1.DataPropertyName = "Realizacja"
-        Me.Column1.HeaderText = "R"
-        Me.Column1.Name = "Column1"
-        Me.Column1.ToolTipText = "Stan realizacji"
-        Me.Column1.Width = 20
+        Me.DataGridView_DOK_Realizacja.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.DataGridView_DOK_Realizacja.DataPropertyName = "Realizacja"
+        Me.DataGridView_DOK_Realizacja.HeaderText = "R"
+        Me.DataGridView_DOK_Realizacja.Name = "DataGridView_DOK_Realizacja"
+        Me.DataGridView_DOK_Realizacja.ToolTipText = "Stan realizacji"
+        Me.DataGridView_DOK_Realizacja.Width = 20
         '
-        'DataGridViewTextBoxColumn2
+        'DataGridView_DOK_Numer
         '
-        Me.DataGridViewTextBoxColumn2.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
-        Me.DataGridViewTextBoxColumn2.DataPropertyName = "Trn_NumerPelny"
+        Me.DataGridView_DOK_Numer.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
+        Me.DataGridView_DOK_Numer.DataPropertyName = "Trn_NumerPelny"
         DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle10.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.DataGridViewTextBoxColumn2.DefaultCellStyle = DataGridViewCellStyle10
-        Me.DataGridViewTextBoxColumn2.HeaderText = "Numer"
-        Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
-        Me.DataGridViewTextBoxColumn2.Width = 63
+        Me.DataGridView_DOK_Numer.DefaultCellStyle = DataGridViewCellStyle10
+        Me.DataGridView_DOK_Numer.HeaderText = "Numer"
+        Me.DataGridView_DOK_Numer.Name = "DataGridView_DOK_Numer"
+        Me.DataGridView_DOK_Numer.Width = 63
         '
-        'DataGridViewTextBoxColumn3
+        'DataGridView_DOK_Podmiot
         '
-        Me.DataGridViewTextBoxColumn3.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
-        Me.DataGridViewTextBoxColumn3.DataPropertyName = "Podmiot"
+        Me.DataGridView_DOK_Podmiot.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.DataGridView_DOK_Podmiot.DataPropertyName = "Podmiot"
         DataGridViewCellStyle11.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle11.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.DataGridViewTextBoxColumn3.DefaultCellStyle = DataGridViewCellStyle11
-        Me.DataGridViewTextBoxColumn3.HeaderText = "Podmiot"
-        Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
+        Me.DataGridView_DOK_Podmiot.DefaultCellStyle = DataGridViewCellStyle11
+        Me.DataGridView_DOK_Podmiot.HeaderText = "Podmiot"
+        Me.DataGridView_DOK_Podmiot.Name = "DataGridView_DOK_Podmiot"
         '
-        'DataGridViewTextBoxColumn4
+        'DataGridView_DOK_Data
         '
-        Me.DataGridViewTextBoxColumn4.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
-        Me.DataGridViewTextBoxColumn4.DataPropertyName = "Trn_dataDok"
-        Me.DataGridViewTextBoxColumn4.HeaderText = "Data"
-        Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
-        Me.DataGridViewTextBoxColumn4.Width = 55
+        Me.DataGridView_DOK_Data.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
+        Me.DataGridView_DOK_Data.DataPropertyName = "Trn_dataDok"
+        Me.DataGridView_DOK_Data.HeaderText = "Data"
+        Me.DataGridView_DOK_Data.Name = "DataGridView_DOK_Data"
+        Me.DataGridView_DOK_Data.Width = 55
         '
         'Panel9
         '

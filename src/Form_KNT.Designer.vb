@@ -37,7 +37,7 @@ Partial Class Form_KNT
         Me.DGV_KNT_KntID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DGV_KNT_KOD = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DGV_KNT_Nazwa = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.DGV_KNT_Ilosc = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DGV_KNT_Miasto = New System.Windows.Forms.DataGridViewTextBoxColumn()
         CType(Me.DGV_KNT, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -108,7 +108,7 @@ Partial Class Form_KNT
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DGV_KNT.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.DGV_KNT.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DGV_KNT.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DGV_KNT_KntID, Me.DGV_KNT_KOD, Me.DGV_KNT_Nazwa, Me.DGV_KNT_Ilosc})
+        Me.DGV_KNT.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DGV_KNT_KntID, Me.DGV_KNT_KOD, Me.DGV_KNT_Nazwa, Me.DGV_KNT_Miasto})
         Me.DGV_KNT.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.DGV_KNT.Location = New System.Drawing.Point(12, 12)
         Me.DGV_KNT.MultiSelect = False
@@ -166,16 +166,16 @@ Partial Class Form_KNT
         Me.DGV_KNT_Nazwa.HeaderText = "Nazwa"
         Me.DGV_KNT_Nazwa.Name = "DGV_KNT_Nazwa"
         '
-        'DGV_KNT_Ilosc
+        'DGV_KNT_Miasto
         '
-        Me.DGV_KNT_Ilosc.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
-        Me.DGV_KNT_Ilosc.DataPropertyName = "Knt_Miasto"
+        Me.DGV_KNT_Miasto.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
+        Me.DGV_KNT_Miasto.DataPropertyName = "Knt_Miasto"
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.DGV_KNT_Ilosc.DefaultCellStyle = DataGridViewCellStyle6
-        Me.DGV_KNT_Ilosc.HeaderText = "Miejscowość"
-        Me.DGV_KNT_Ilosc.Name = "DGV_KNT_Ilosc"
-        Me.DGV_KNT_Ilosc.Width = 93
+        Me.DGV_KNT_Miasto.DefaultCellStyle = DataGridViewCellStyle6
+        Me.DGV_KNT_Miasto.HeaderText = "Miejscowość"
+        Me.DGV_KNT_Miasto.Name = "DGV_KNT_Miasto"
+        Me.DGV_KNT_Miasto.Width = 93
         '
         'Form_KNT
         '
@@ -209,5 +209,5 @@ Partial Class Form_KNT
     Friend WithEvents DGV_KNT_KntID As DataGridViewTextBoxColumn
     Friend WithEvents DGV_KNT_KOD As DataGridViewTextBoxColumn
     Friend WithEvents DGV_KNT_Nazwa As DataGridViewTextBoxColumn
-    Friend WithEvents DGV_KNT_Ilosc As DataGridViewTextBoxColumn
+    Friend WithEvents DGV_KNT_Miasto As DataGridViewTextBoxColumn
 End Class

@@ -168,7 +168,7 @@ Module GenerujDokumenty
             ElseIf _TypDokumentu = 308 Then
                 ' With no row selected, SelectedRows(0) throws and control goes to the Catch at
                 ' the end of this method.
-                Dim Trn_TrnID As Integer = Form1.DataGridView_DOK.SelectedRows(0).Cells("DataGridViewTextBoxColumn1").Value
+                Dim Trn_TrnID As Integer = Form1.DataGridView_DOK.SelectedRows(0).Cells("DataGridView_DOK_ID").Value
                 Dokument1 = Dokumenty("Trn_TrnID = " & Trn_TrnID)
 
                 ' This builds a one-row recordset with a single ID column holding this document's
@@ -312,7 +312,7 @@ Module GenerujDokumenty
                 oo()
             ElseIf _TypDokumentu = 309 Then
 
-                Dim Trn_TrnID As Integer = Form1.DataGridView_DOK.SelectedRows(0).Cells("DataGridViewTextBoxColumn1").Value
+                Dim Trn_TrnID As Integer = Form1.DataGridView_DOK.SelectedRows(0).Cells("DataGridView_DOK_ID").Value
                 Dokument1 = Dokumenty("Trn_TrnID = " & Trn_TrnID)
 
                 rs.Open("select ID= " & Dokument1.ID, JK_OPT_Sesja.Connection, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic, 1)

@@ -39,7 +39,7 @@ Public Class SkanowanieTests
     Public Sub ZD_to_PZ_lists_open_orders_and_scans_raise_the_count_of_the_picked_line()
         UI(Sub()
                Dim f As Form1 = Okno("RB_ZDPZ")
-               Assert.Equal({"ZD/1/2026"}, Kolumna(f.DataGridView_DOK, "DataGridViewTextBoxColumn2"))
+               Assert.Equal({"ZD/1/2026"}, Kolumna(f.DataGridView_DOK, "DataGridView_DOK_Numer"))
                Wybierz(f.DataGridView_DOK_POZ, "DataGridView_DOK_POZ_KOD", "MLOTEK-01")
                Dim linia As DataGridViewRow = f.DataGridView_DOK_POZ.SelectedRows(0)
                Assert.Equal(1D, CDec(linia.Cells("DataGridView_DOK_POZ_Ilosc_Zrealizowano").Value))
@@ -55,7 +55,7 @@ Public Class SkanowanieTests
         UI(Sub()
                Dim f As Form1 = Okno("RB_ROWZ")
                f._Czy_Sprawdzac_Cechy_W_Optimie = True
-               Assert.Equal({"RO/1/2026"}, Kolumna(f.DataGridView_DOK, "DataGridViewTextBoxColumn2"))
+               Assert.Equal({"RO/1/2026"}, Kolumna(f.DataGridView_DOK, "DataGridView_DOK_Numer"))
                Wybierz(f.DataGridView_DOK_POZ, "DataGridView_DOK_POZ_KOD", "KABEL-03")
                Skanuj(f, "C-03-01 C-99")
                Assert.Equal({"OK", "Brak w Optimie"}, Kolumna(f.DGV_Pozycje, "DGV_Pozycje_STATUS"))

@@ -14,7 +14,7 @@ Public Class StartTests
                Assert.Equal("Grupa główna", f.TreeView_Grupy.Nodes(0).Text)
                Assert.Equal({"ELEKTRYKA", "NARZEDZIA"}, (From n As TreeNode In f.TreeView_Grupy.Nodes(0).Nodes Select n.Text).ToArray)
                Assert.Equal("MLOTKI", f.TreeView_Grupy.Nodes(0).Nodes(1).Nodes(0).Text)
-               Assert.Equal({"RO/1/2026"}, Kolumna(f.DataGridView_DOK, "DataGridViewTextBoxColumn2").ToArray)
+               Assert.Equal({"RO/1/2026"}, Kolumna(f.DataGridView_DOK, "DataGridView_DOK_Numer").ToArray)
                Assert.Equal(4, f.DGV_Towary.Rows.Count)
                f.Dispose()
            End Sub)
