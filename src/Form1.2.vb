@@ -265,8 +265,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox_Filtr_TWR.KeyDown
-        ' Keys.Return and Keys.Enter have the same value, so either test alone would match.
-        If e.KeyCode = Keys.Return Or e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter Then
             Button_Filtruj_Click(sender, e)
         End If
     End Sub
@@ -441,7 +440,7 @@ Partial Public Class Form1
         If DGV_Pozycje.SelectedRows.Count > 0 Then
 
             If _TypDokumentu < 0 Then
-                DGV_Pozycje.Rows.RemoveAt(CInt(DGV_Pozycje.Rows.Item(DGV_Pozycje.SelectedRows.Item(0).Index).Index))
+                DGV_Pozycje.Rows.RemoveAt(DGV_Pozycje.SelectedRows.Item(0).Index)
             Else
 
                 ' In document mode, the scan count of the first matching document line drops by
@@ -453,9 +452,7 @@ Partial Public Class Form1
                     End If
                 Next
 
-                Dim _RowID As Integer = DGV_Pozycje.Rows.Item(DGV_Pozycje.SelectedRows.Item(0).Index).Cells("DGV_Pozycje_RowID").Value
-
-                DGV_Pozycje.Rows.RemoveAt(CInt(DGV_Pozycje.Rows.Item(DGV_Pozycje.SelectedRows.Item(0).Index).Index))
+                DGV_Pozycje.Rows.RemoveAt(DGV_Pozycje.SelectedRows.Item(0).Index)
 
             End If
 

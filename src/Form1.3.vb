@@ -283,9 +283,8 @@ Partial Public Class Form1
     TextBox_SKANUJ.BackColor = Color.LightGreen
   End Sub
   Private Sub TextBox_SKANUJ_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox_SKANUJ.KeyDown
-    ' Keys.Enter and Keys.Return have the same value. SuppressKeyPress stops the Enter key from
-    ' reaching the box.
-    If e.KeyCode = Keys.Enter Or e.KeyCode = System.Windows.Forms.Keys.Return Then
+    ' SuppressKeyPress stops the Enter key from reaching the box.
+    If e.KeyCode = Keys.Enter Then
       Button_DoDokumentu.PerformClick()
       e.SuppressKeyPress = True
     End If

@@ -31,8 +31,7 @@ Partial Public Class Form1
         DGV_Pozycje.Refresh()
         ' Only non-negative document types have per-line scan counters to reset; negative types
         ' leave them untouched.
-        If _TypDokumentu < 0 Then
-        Else
+        If _TypDokumentu >= 0 Then
 
             For Each Dok_Row As DataGridViewRow In DataGridView_DOK_POZ.Rows
                 Dok_Row.Cells("DataGridView_DOK_POZ_SKAN").Value = ""
@@ -210,19 +209,19 @@ Partial Public Class Form1
 
     Private Sub TextBox_Filtr_DOK_POZ_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox_Filtr_DOK_POZ.KeyDown
         ' Enter runs the same filter as the button.
-        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter Then
             Button_Filtruj_DOK_POZ.PerformClick()
         End If
     End Sub
 
     Private Sub TextBox_Filtr_DOK_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox_Filtr_DOK.KeyDown
-        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter Then
             Button_Filtruj_DOK.PerformClick()
         End If
     End Sub
 
     Private Sub TextBox_Filtr_Cechy_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox_Filtr_Cechy.KeyDown
-        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter Then
             Button_Filtruj_Cechy.PerformClick()
         End If
     End Sub
@@ -231,7 +230,7 @@ Partial Public Class Form1
         Dim f As New Form_KNT
         ' Any result other than OK resets the partner to the undetermined one with ID 1, so Tag
         ' always holds an ID afterwards.
-        If CType(f, Form).ShowDialog() = DialogResult.OK Then
+        If f.ShowDialog() = DialogResult.OK Then
             Label_KNT.Text = f._KNT_Nazwa
             Label_KNT.Tag = f._KNT_ID
         Else
@@ -257,7 +256,7 @@ Partial Public Class Form1
                 If _TypDokumentu < 0 Then
                     ' For negative document types no document line keeps a scan count, so the row
                     ' is only removed.
-                    DGV_Pozycje.Rows.RemoveAt(DGV_Pozycje.Rows(_i).Index)
+                    DGV_Pozycje.Rows.RemoveAt(_i)
                 Else
                     ' kolejno jak dodawane
                     For Each Dok_Row As DataGridViewRow In DataGridView_DOK_POZ.Rows
@@ -268,9 +267,7 @@ Partial Public Class Form1
                             Exit For
                         End If
                     Next
-                    Dim _RowID As Integer = DGV_Pozycje.Rows(_i).Cells("DGV_Pozycje_RowID").Value
-
-                    DGV_Pozycje.Rows.RemoveAt(DGV_Pozycje.Rows(_i).Index)
+                    DGV_Pozycje.Rows.RemoveAt(_i)
 
                 End If
             End If

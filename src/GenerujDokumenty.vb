@@ -264,10 +264,8 @@ Module GenerujDokumenty
                 ' "Tak".
                 If JK_Rejestry.Rejestr_Odczytaj("Czy dopełniać do pełnego RO w przypadku braku zeskanowanych pozycji <Tak/Nie>", False).ToString.Trim.ToUpper = "TAK" Then
 
-                    Dim List1 As New ArrayList
                     Dim List2 As New ArrayList
                     For Each wiersz As DataGridViewRow In Form1.DataGridView_DOK_POZ.Rows
-                        List1.Add(wiersz.Cells("DataGridView_DOK_POZ_ID").Value)
                         List2.Add(wiersz.Cells("DataGridView_DOK_POZ_Ilosc").Value)
                     Next
 
