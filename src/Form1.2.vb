@@ -264,20 +264,20 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox_Filtr_TWR.KeyDown
+    Private Sub TextBox_Filtr_TWR_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox_Filtr_TWR.KeyDown
         If e.KeyCode = Keys.Enter Then
-            Button_Filtruj_Click(sender, e)
+            Button_Filtruj_TWR_Click(sender, e)
         End If
     End Sub
 
-    Private Sub Button_Filtruj_Click(sender As Object, e As EventArgs) Handles Button_Filtruj_TWR.Click
+    Private Sub Button_Filtruj_TWR_Click(sender As Object, e As EventArgs) Handles Button_Filtruj_TWR.Click
         Wczytaj_Towary()
 
         If RB_LISTA_CECH.Checked Then Wczytaj_Cechy()
 
     End Sub
 
-    Private Sub Button_Filtruj_Kasuj_Click(sender As Object, e As EventArgs) Handles Button_Filtruj_TWR_Kasuj.Click
+    Private Sub Button_Filtruj_TWR_Kasuj_Click(sender As Object, e As EventArgs) Handles Button_Filtruj_TWR_Kasuj.Click
         TextBox_Filtr_TWR.Text = ""
 
         Wczytaj_Towary()

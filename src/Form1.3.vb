@@ -80,43 +80,43 @@ Partial Public Class Form1
 
     End If
 
-    Dim Opis As String = ""
+    Dim Zapytanie As String = ""
 
     ' For each row, only the attribute slots (1 to 10) whose id equals _Lokalizacja_ID contribute
     ' a value. The others add '', so the result is the location value held in that row.
-    Opis += "select distinct " 'LOKALIZACJE
+    Zapytanie += "select distinct " 'LOKALIZACJE
 
-    Opis += "case when TsD_Cecha1_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha1_Wartosc else '' end + "
-    Opis += "case when TsD_Cecha2_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha2_Wartosc else '' end + "
-    Opis += "case when TsD_Cecha3_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha3_Wartosc else '' end + "
-    Opis += "case when TsD_Cecha4_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha4_Wartosc else '' end + "
-    Opis += "case when TsD_Cecha5_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha5_Wartosc else '' end + "
-    Opis += "case when TsD_Cecha6_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha6_Wartosc else '' end + "
-    Opis += "case when TsD_Cecha7_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha7_Wartosc else '' end + "
-    Opis += "case when TsD_Cecha8_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha8_Wartosc else '' end + "
-    Opis += "case when TsD_Cecha9_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha9_Wartosc else '' end + "
-    Opis += "case when TsD_Cecha10_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha10_Wartosc else '' end as cecha "
+    Zapytanie += "case when TsD_Cecha1_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha1_Wartosc else '' end + "
+    Zapytanie += "case when TsD_Cecha2_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha2_Wartosc else '' end + "
+    Zapytanie += "case when TsD_Cecha3_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha3_Wartosc else '' end + "
+    Zapytanie += "case when TsD_Cecha4_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha4_Wartosc else '' end + "
+    Zapytanie += "case when TsD_Cecha5_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha5_Wartosc else '' end + "
+    Zapytanie += "case when TsD_Cecha6_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha6_Wartosc else '' end + "
+    Zapytanie += "case when TsD_Cecha7_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha7_Wartosc else '' end + "
+    Zapytanie += "case when TsD_Cecha8_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha8_Wartosc else '' end + "
+    Zapytanie += "case when TsD_Cecha9_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha9_Wartosc else '' end + "
+    Zapytanie += "case when TsD_Cecha10_DeAId = " & GenerujDokumenty._Lokalizacja_ID & "  then TsD_Cecha10_Wartosc else '' end as cecha "
 
     'czyli - zaciągamy istniejące cechy TSelem ktorych id = _Lokalizacja_ID
-    Opis += "FROM CDN.TraSElemDost INNER JOIN CDN.TraElem ON CDN.TraSElemDost.TsD_TrEId = CDN.TraElem.TrE_TrEID "
-    Opis += "WHERE     "
-    Opis += "( "
-    Opis += "(TsD_Cecha1_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
-    Opis += "(TsD_Cecha2_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
-    Opis += "(TsD_Cecha3_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
-    Opis += "(TsD_Cecha4_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
-    Opis += "(TsD_Cecha5_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
-    Opis += "(TsD_Cecha6_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
-    Opis += "(TsD_Cecha7_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
-    Opis += "(TsD_Cecha8_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
-    Opis += "(TsD_Cecha9_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
-    Opis += "(TsD_Cecha10_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) "
-    Opis += ") "
+    Zapytanie += "FROM CDN.TraSElemDost INNER JOIN CDN.TraElem ON CDN.TraSElemDost.TsD_TrEId = CDN.TraElem.TrE_TrEID "
+    Zapytanie += "WHERE     "
+    Zapytanie += "( "
+    Zapytanie += "(TsD_Cecha1_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
+    Zapytanie += "(TsD_Cecha2_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
+    Zapytanie += "(TsD_Cecha3_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
+    Zapytanie += "(TsD_Cecha4_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
+    Zapytanie += "(TsD_Cecha5_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
+    Zapytanie += "(TsD_Cecha6_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
+    Zapytanie += "(TsD_Cecha7_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
+    Zapytanie += "(TsD_Cecha8_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
+    Zapytanie += "(TsD_Cecha9_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) OR "
+    Zapytanie += "(TsD_Cecha10_DeAId = " & GenerujDokumenty._Lokalizacja_ID & " ) "
+    Zapytanie += ") "
 
     Dim T_Cechy_Optima As New ArrayList
     ' When checking is off, the list stays empty, so every entry counts as not in Optima.
     If _Czy_Sprawdzac_Cechy_W_Optimie Then
-      Dim DT As DataTable = Tabela_WykonajPolecenie_ExecuteReader(Opis, False, 0)
+      Dim DT As DataTable = Tabela_WykonajPolecenie_ExecuteReader(Zapytanie, False, 0)
       For Each rw As DataRow In DT.Rows
         T_Cechy_Optima.Add(rw(0))
       Next
@@ -125,8 +125,8 @@ Partial Public Class Form1
     'tutaj przygotowujemy cechy do zapisania albo wywalenia... 
 
     Dim L_POZ As Integer = T_LCECH.Count
-    Dim L_POZ_OK As Integer = 0
-    Dim L_POZ_NO As Integer = 0
+    Dim L_POZ_Sprawdzone As Integer = 0
+    Dim L_POZ_Dodane As Integer = 0
     Dim CechyWPozycjach As New ArrayList
     For Each row As DataGridViewRow In DGV_Pozycje.Rows
       CechyWPozycjach.Add(row.Cells("DGV_Pozycje_Cecha").Value.ToString.ToUpper)
@@ -139,9 +139,9 @@ Partial Public Class Form1
     For Each LC As String In T_LCECH
 
       ' PROGRESS
-      If (L_POZ_OK \ 20) = (L_POZ_OK / 20) Then
+      If (L_POZ_Sprawdzone \ 20) = (L_POZ_Sprawdzone / 20) Then
         ' L_POZ is Count, so a batch of 50 shows "(20 z 50)".
-        TSL_Status.Text = "(" & L_POZ_OK & " z " & L_POZ & ") "
+        TSL_Status.Text = "(" & L_POZ_Sprawdzone & " z " & L_POZ & ") "
         Application.DoEvents()
       End If
 
@@ -151,17 +151,16 @@ Partial Public Class Form1
       End If
 
       Dim PowielP As Boolean = False
-      ' L_POZ_OK is still the current index here. The first occurrence of a value passes and later
+      ' L_POZ_Sprawdzone is still the current index here. The first occurrence of a value passes and later
       ' repeats are flagged, e.g. for A, B, A only the entry at index 2 is flagged.
-      If Not T_LCECH.IndexOf(LC) = L_POZ_OK Then
+      If Not T_LCECH.IndexOf(LC) = L_POZ_Sprawdzone Then
         If Not T_LCECH.IndexOf(LC) = T_LCECH.LastIndexOf(LC) Then PowielP = True ' Czy Powiela się w Tabeli
       End If
       ' This catches values already in the grid and values added earlier in this batch, in any case.
       If CechyWPozycjach.IndexOf(LC.ToUpper) > -1 Then PowielP = True 'Czy istnieje już w tabeli
 
-      ' Incremented after the duplicate test and also for rejected entries. L_POZ_OK therefore
-      ' counts every processed entry, while L_POZ_NO counts only added rows.
-      L_POZ_OK += 1
+      ' Incremented after the duplicate test, also for rejected entries.
+      L_POZ_Sprawdzone += 1
 
       If PowielP Then
         ' Both calls send the same text. Only the second argument changes, once more than five
@@ -172,7 +171,7 @@ Partial Public Class Form1
           Form_Status_Dodaj_Opis("#P" & DGV_Pozycje.Rows(Nr_Wiersza).Cells("DGV_Pozycje_Kod").Value & " <=> " & LC & " Już skanowano! - Powiela się! - Nie dodam do dokumentu!", False, "", False, False)
         End If
       Else
-        L_POZ_NO += 1
+        L_POZ_Dodane += 1
         ' Rows.Add returns the index of the new row. Later cell writes rely on that index.
         Nr_Wiersza = DGV_Pozycje.Rows.Add(1)
 
@@ -246,11 +245,11 @@ Partial Public Class Form1
 
     'ZWIĘKSZAMY ILOŚĆ ZESKANOWANYCH
     If DataGridView_DOK_POZ.SelectedRows.Count > 0 Then
-      Dim Loki As Double = 0
+      Dim Zeskanowane As Double = 0
       ' Appending "" turns an empty or Nothing cell into "", which is treated as 0.
-      If DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_SKAN").Value & "" = "" Then Loki = 0 Else Loki = DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_SKAN").Value
+      If DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_SKAN").Value & "" = "" Then Zeskanowane = 0 Else Zeskanowane = DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_SKAN").Value
       ' Adds the entries that became rows, not those rejected as repeats.
-      DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_SKAN").Value = Loki + L_POZ_NO
+      DataGridView_DOK_POZ.SelectedRows(0).Cells("DataGridView_DOK_POZ_SKAN").Value = Zeskanowane + L_POZ_Dodane
     End If
 
 

@@ -139,7 +139,7 @@ Partial Public Class Form1
             Dim _Ostatnia As Integer = DGV_Cechy.ColumnCount - 1
             Do While _i < _Ostatnia
                 _i += 1
-                Dim _JK_Cecha_Visible As Boolean = True
+                Dim _Ukryj_Kolumne As Boolean = True
 
                 Select Case DGV_Cechy.Columns(_i).DataPropertyName.Trim.ToUpper
                     Case "lokalizacja".ToUpper
@@ -160,7 +160,7 @@ Partial Public Class Form1
                                 ' A column without "TSD_" in its name that has a non-blank value
                                 ' clears the flag at the first such cell.
                                 If InStr(_ColumnName, "TSD_") = 0 Then
-                                    _JK_Cecha_Visible = False
+                                    _Ukryj_Kolumne = False
                                     Exit For
                                 End If
 
@@ -169,9 +169,9 @@ Partial Public Class Form1
 
                 End Select
 
-                ' The flag is inverted here. A column is shown only if it lacks "TSD_" and holds a
-                ' non-blank value; a LOKALIZACJA column is always hidden.
-                DGV_Cechy.Columns(_i).Visible = Not _JK_Cecha_Visible
+                ' A column is shown only if it lacks "TSD_" and holds a non-blank value; a
+                ' LOKALIZACJA column is always hidden.
+                DGV_Cechy.Columns(_i).Visible = Not _Ukryj_Kolumne
 
                 DGV_Cechy.Columns(_i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 

@@ -34,7 +34,7 @@ Module GenerujDokumenty
             ' through it at the end.
             JK_OPT_Sesja = JK_OPT_Login.CreateSession
 
-            Dim obiekt As CDNHlmn.SerwisHaMag = JK_OPT_Sesja.CreateObject("CDN.SerwisHaMag")
+            Dim Serwis As CDNHlmn.SerwisHaMag = JK_OPT_Sesja.CreateObject("CDN.SerwisHaMag")
             Dim Wynik_Bufor As Integer
             Dim Wynik_ID_Nowych_Dokumentow1 As Integer
             Dim Wynik_ID_Nowych_Dokumentow2 As Integer
@@ -177,7 +177,7 @@ Module GenerujDokumenty
 
                 ' The selected document is converted to type 306. The ID of the new document comes
                 ' back in Wynik_ID_Nowych_Dokumentow2, which is read just below.
-                obiekt.AgregujDokumenty2(Dokument1.TypDokumentu, rs, 0, 306, Wynik_Bufor, Wynik_ID_Nowych_Dokumentow1, Wynik_ID_Nowych_Dokumentow2)
+                Serwis.AgregujDokumenty2(Dokument1.TypDokumentu, rs, 0, 306, Wynik_Bufor, Wynik_ID_Nowych_Dokumentow1, Wynik_ID_Nowych_Dokumentow2)
 
                 ' The session is re-created, and Dokumenty with it, so the aggregated document is
                 ' loaded through the session that is saved at the end.
@@ -264,9 +264,9 @@ Module GenerujDokumenty
                 ' "Tak".
                 If JK_Rejestry.Rejestr_Odczytaj("Czy dopełniać do pełnego RO w przypadku braku zeskanowanych pozycji <Tak/Nie>", False).ToString.Trim.ToUpper = "TAK" Then
 
-                    Dim List2 As New ArrayList
+                    Dim Ilosci_DOK_POZ As New ArrayList
                     For Each wiersz As DataGridViewRow In Form1.DataGridView_DOK_POZ.Rows
-                        List2.Add(wiersz.Cells("DataGridView_DOK_POZ_Ilosc").Value)
+                        Ilosci_DOK_POZ.Add(wiersz.Cells("DataGridView_DOK_POZ_Ilosc").Value)
                     Next
 
                     Dim i As Integer = 0
@@ -274,12 +274,12 @@ Module GenerujDokumenty
                     For Each Element As ElementHaMagClass In Dokument1.Elementy
 
                         ' This relies on Dokument1.Elementy coming back in the same order as the
-                        ' DataGridView_DOK_POZ rows, because i indexes List2 by position. For
+                        ' DataGridView_DOK_POZ rows, because i indexes Ilosci_DOK_POZ by position. For
                         ' example, 5 ordered and 3 scanned gives dopelnij_ile = 2, and the first
                         ' two deliveries with quantity 0 are each set to 1. If more were scanned
                         ' than ordered, the value is negative and the loop below exits at once.
-                        If Element.IloscJM <> List2(i) Then
-                            dopelnij_ile = List2(i) - Element.IloscJM
+                        If Element.IloscJM <> Ilosci_DOK_POZ(i) Then
+                            dopelnij_ile = Ilosci_DOK_POZ(i) - Element.IloscJM
 
                             For Each Dostawa As DostawaElemClass In Element.Dostawy
                                 ' Each zero-quantity delivery gets exactly 1, so the top-up never
@@ -315,7 +315,7 @@ Module GenerujDokumenty
 
                 rs.Open("select ID= " & Dokument1.ID, JK_OPT_Sesja.Connection, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic, 1)
 
-                obiekt.AgregujDokumenty2(Dokument1.TypDokumentu, rs, 0, 307, Wynik_Bufor, Wynik_ID_Nowych_Dokumentow1, Wynik_ID_Nowych_Dokumentow2)
+                Serwis.AgregujDokumenty2(Dokument1.TypDokumentu, rs, 0, 307, Wynik_Bufor, Wynik_ID_Nowych_Dokumentow1, Wynik_ID_Nowych_Dokumentow2)
 
                 JK_OPT_Sesja = JK_OPT_Login.CreateSession
                 Dokumenty = JK_OPT_Sesja.CreateObject("CDN.DokumentyHaMag")
