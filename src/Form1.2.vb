@@ -68,20 +68,20 @@ Partial Public Class Form1
         ' Tag 1 goes with the "!NIEOKREŚLONY!" text until a contractor is chosen.
         Label_KNT.Tag = 1
 
-        Dim _Tab_ = Tabela_Select("DeA_DeAId, DeA_Format", "CDN.DefAtrybuty", "(DeA_Kod = '" & _Lokalizacja.Replace("'", "''") & "') AND (DeA_Typ = 1)", "", False, 0)
+        Dim _Tab_Atrybut = Tabela_Select("DeA_DeAId, DeA_Format", "CDN.DefAtrybuty", "(DeA_Kod = '" & _Lokalizacja.Replace("'", "''") & "') AND (DeA_Typ = 1)", "", False, 0)
 
-        If _Tab_.Rows.Count = 0 Then
+        If _Tab_Atrybut.Rows.Count = 0 Then
             JK_Komunikat(JK_Funkcje_Graficzne._Tlo.Czerwony, JK_Funkcje_Graficzne._Ikona.Stop_, "", "|Brak atrybutu " & _Lokalizacja & " ustawionego w konfiguracji!||Dalsza praca nie będzie mozliwa!", "", JK_Funkcje_Graficzne._Button_Ikona.OK, "", JK_Funkcje_Graficzne._Button_Ikona.Brak, True, -1, DialogResult.OK, -1, "", JK_Funkcje_Graficzne._Button_Ikona.Brak, Nothing)
             _Blokada = True
         Else
 
             ' Only formats 1 and 3 are accepted. Any other format blocks the form the same way as
             ' a missing attribute.
-            If (_Tab_.Rows(0).Item("DeA_Format") = 1 Or _Tab_.Rows(0).Item("DeA_Format") = 3) Then
+            If (_Tab_Atrybut.Rows(0).Item("DeA_Format") = 1 Or _Tab_Atrybut.Rows(0).Item("DeA_Format") = 3) Then
 
-                _Lokalizacja_ID = _Tab_.Rows(0).Item("DeA_DeAId")
+                _Lokalizacja_ID = _Tab_Atrybut.Rows(0).Item("DeA_DeAId")
 
-                If _Tab_.Rows(0).Item("DeA_Format") = 1 Then
+                If _Tab_Atrybut.Rows(0).Item("DeA_Format") = 1 Then
 
                     ' Format 1 holds free-text values, so the list is every distinct value found
                     ' in any of the ten feature slots. Rows whose slots do not hold the location

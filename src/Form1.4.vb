@@ -148,7 +148,7 @@ Partial Public Class Form1
                         For __i As Integer = 0 To DGV_Cechy.Rows.Count - 1
                             ' Appending "" turns a null or DBNull cell into an empty string before
                             ' trimming.
-                            If (DGV_Cechy.Rows(__i).Cells(_i).Value & "").ToString.Trim <> "" Then
+                            If (DGV_Cechy.Rows(__i).Cells(_i).Value & "").Trim <> "" Then
                                 Dim _ColumnName As String = DGV_Cechy.Columns(_i).DataPropertyName.Trim.ToUpper
                                 ' Feature value columns take their header from the matching _KOD
                                 ' column of the first row.

@@ -1,5 +1,5 @@
 -- Stand-in for the ERP's SQL Server database (schema CDN), on PostgreSQL: the tables and views that
--- the program's SQL names, with a small company to try every job on. Loading it again starts anew.
+-- the program's SQL names, with a small company to try each mode on. Loading it again starts anew.
 SET client_min_messages = warning;
 DROP SCHEMA IF EXISTS cdn CASCADE;
 DROP SCHEMA IF EXISTS dbo CASCADE;
